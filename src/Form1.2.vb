@@ -212,11 +212,157 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub FillCombos()
+        ' The four presets are the texts Makecfg knows; Custom takes its custom branch.
+        cmbglobal.Items.AddRange(New String() {"Low", "Medium", "High", "VeryHigh", "Custom"})
+        For Each combo_settings As Control In GroupBox1.Controls
+            ' Only the eleven quality boxes carry an AccessibleName.
+            If combo_settings.AccessibleName <> "" Then
+                CType(combo_settings, ComboBox).Items.AddRange(New String() {"Low", "Medium", "High", "VeryHigh"})
+            End If
+        Next
+        ' "WxH" is split into r_width and r_height by the run.
+        cmbResolution.Items.AddRange(New String() {"800x600", "1024x768", "1152x864", "1280x720", "1280x768", _
+            "1280x800", "1280x960", "1280x1024", "1360x768", "1440x900", "1600x900", "1600x1200", "1680x1050", _
+            "1920x1080", "1920x1200", "2048x1536", "2560x1600"})
+        ' ConvertAA reads the first character as the level and a last "Q" as the mode.
+        ComboBoxAA.Items.AddRange(New String() {"No AA", "2x", "4x", "8x", "8xQ", "16x", "16xQ"})
+
+        timedemos(0, 0) = "benchmark_gpu"
+        timedemos(0, 1) = pathToMain & "Game\Levels\island\benchmark_gpu.tmd"
+        timedemos(0, 2) = pathToMain & "Game\Levels\island"
+        timedemos(1, 0) = "benchmark_cpu"
+        timedemos(1, 1) = pathToMain & "Game\Levels\island\benchmark_cpu.tmd"
+        timedemos(1, 2) = pathToMain & "Game\Levels\island"
+        cmbTimedemo.Items.Add(timedemos(0, 0))
+        cmbTimedemo.Items.Add(timedemos(1, 0))
+        PopulateCustomMaps()
+        ' Selecting the demo sets its tooltip and MapName.
+        cmbTimedemo.SelectedIndex = 0
+
+        ' The preset sets the eleven quality boxes as well.
+        cmbglobal.Text = "High"
+        cmbResolution.Text = "1024x768"
+        ComboBoxAA.Text = "No AA"
+        txtruns.Text = "3"
+        txtTOD.Text = "12"
+
+        Dim IniFile As String = Application.StartupPath & "\BenchmarkTool.ini"
+        If Not File.Exists(IniFile) Then makeIni()
+        For Each IniLine As String In File.ReadAllLines(IniFile)
+            If IniLine.StartsWith("DisableTips=") Then CheckBox5.Checked = IniLine.Substring(12)
+            If IniLine.StartsWith("ClearLog=") Then chkClearLog.Checked = IniLine.Substring(9)
+        Next
+    End Sub
+
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Label30.Text = ""   'remove any previous error string in the text box
 
+        Dim queued As Integer = ListBox1.Items.Count
         makebatchrun()
+        ' A refused entry flashes the red frame around ">>" until Timer1 ticks.
+        If ListBox1.Items.Count = queued Then
+            Panel1.Visible = True
+            Button9.ForeColor = Color.Red
+            Timer1.Start()
+        End If
 
+    End Sub
+
+    Private Sub btnBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBegin.Click
+        If ListBox1.Items.Count = 0 Then
+            TextBox3.Text = "Error - The queue is empty, add runs with >> first" + vbCrLf
+            Exit Sub
+        End If
+
+        Dim i As Integer = cmbTimedemo.SelectedIndex
+        LogFile = timedemos(i, 2) & "\" & timedemos(i, 0) & ".log"
+        If chkClearLog.Checked Then File.Delete(LogFile)
+        ' MakeSummary copies the log's first line, so a new log starts with the title.
+        If Not File.Exists(LogFile) Then Logit(Me.Text, False)
+        If chkVsynch.Checked Then iVsynch = 1 Else iVsynch = 0
+        strDemo = timedemos(i, 0)
+
+        btnBegin.Enabled = False
+        Button9.Enabled = False
+        ListBox1.Enabled = False
+        btnEnd.Enabled = True
+        btnPause.Enabled = True
+        StopFlag = False
+        PauseFlag = False
+        Label30.Text = "Running"
+        ProgressBar1.Maximum = ListBox1.Items.Count
+        ProgressBar1.Value = 0
+
+        ' With neither DX box checked the game uses its default.
+        Dim GameArgs As String = "-DEVMODE +map " & MapName & " +exec Custom_Benchmark"
+        If RadioButton1.Checked Then
+            GameArgs &= " -dx9"
+            DXVer = "DX9"
+        ElseIf RadioButton2.Checked Then
+            GameArgs &= " -dx10"
+            DXVer = "DX10"
+        End If
+
+        For item As Integer = 0 To ListBox1.Items.Count - 1
+            ' FinishCfg reads the selected item.
+            ListBox1.SelectedIndex = item
+            ' "<W>x<H> '<AA>' Quality-<q> #<n> times @ <tod>", as makebatchrun writes it.
+            strEntry = ListBox1.Items(item)
+            Dim res As String = strEntry.Substring(0, strEntry.IndexOf(" "))
+            Hres = res.Split("x"c)(0)
+            Vres = res.Split("x"c)(1)
+            Dim AA As String = strEntry.Split("'"c)(1)
+            GlobalSettings = strEntry.Substring(strEntry.IndexOf("Quality-") + 8, strEntry.IndexOf(" #") - strEntry.IndexOf("Quality-") - 8)
+            NumRuns = strEntry.Substring(strEntry.IndexOf(" #") + 2, strEntry.IndexOf(" times") - strEntry.IndexOf(" #") - 2)
+            TOD = strEntry.Substring(strEntry.IndexOf("@ ") + 2)
+
+            ' MakeSummary reads these lines back: the details must follow the "Run #" line.
+            Logit("NEXT BENCH RUN- " & strEntry & " - " & DateTime.Now, True)
+            Logit("Run #" & (item + 1) & " of " & ListBox1.Items.Count, True)
+            If chkX64.Checked Then
+                Logit(res & ", " & AA & ", " & DXVer & " 64 bit test", True)
+            Else
+                Logit(res & ", " & AA & ", " & DXVer & " 32 bit test", True)
+            End If
+            Logit("Quality: " & GlobalSettings, True)
+            Makecfg()
+
+            Dim game As Process
+            If chkX64.Checked Then
+                game = Process.Start(pathToMain & "Bin64\crysis.exe", GameArgs)
+                x64bitWrkAround()
+            Else
+                game = Process.Start(pathToCrysis, GameArgs)
+            End If
+            While Not game.HasExited
+                Sleep(1000000)
+            End While
+            TextBox3.Text = File.ReadAllText(LogFile)
+            ProgressBar1.Value = item + 1
+
+            ' A stop ends the queue after the test that was running.
+            If StopFlag Or item = ListBox1.Items.Count - 1 Then Exit For
+            For count As Integer = 3 To 1 Step -1
+                If Not PauseFlag Then btnPause.Text = "Pause (" & count & ")"
+                Sleep(10000000)
+            Next
+            If Not PauseFlag Then btnPause.Text = "Pause"
+            While PauseFlag
+                Sleep(1000000)
+            End While
+            If StopFlag Then Exit For
+        Next
+
+        MakeSummary()
+        btnSaveOutput.Enabled = True
+        btnEnd.Enabled = False
+        btnPause.Enabled = False
+        btnEnd.Text = "Stop Testing Run"
+        btnPause.Text = "Pause"
+        btnPause.ForeColor = Color.Black
+        ' The queue stays locked until Clear.
+        If StopFlag Then Label30.Text = "Queue stopped" Else Label30.Text = "Queue finished"
     End Sub
 
 

@@ -9,12 +9,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Private Declare Function SetProcessWorkingSetSize Lib "kernel32.dll" (ByVal process As IntPtr, _
-            ByVal minimumWorkingSetSize As Integer, ByVal maximumWorkingSetSize  _
-            As Integer) As Integer
-
-
-
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveOutput.Click
         With SaveFileDialog1
             .Title = "Save Benchmark Results"
@@ -36,7 +30,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         With FolderBrowserDialog1
             .RootFolder = Environment.SpecialFolder.MyComputer
             .Description = "Browse to and select a map folder"
@@ -44,11 +38,72 @@ Partial Public Class Form1
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             MessageBox.Show("OK")
             If Directory.GetFiles(FolderBrowserDialog1.SelectedPath, "*.tmd").Length > 0 Then
+                ' Each timedemo becomes a new row after the rows in use, and the first one added
+                ' is selected.
+                Dim FirstAdded As Integer = cmbTimedemo.Items.Count
+                For Each tmd As String In Directory.GetFiles(FolderBrowserDialog1.SelectedPath, "*.tmd")
+                    Dim row As Integer = cmbTimedemo.Items.Count
+                    timedemos(row, 0) = Path.GetFileNameWithoutExtension(tmd)
+                    timedemos(row, 1) = tmd
+                    timedemos(row, 2) = FolderBrowserDialog1.SelectedPath
+                    cmbTimedemo.Items.Add(timedemos(row, 0))
+                Next
+                cmbTimedemo.SelectedIndex = FirstAdded
             Else
                 MessageBox.Show("No timedemo file has been found in that folder")
             End If
         End If
 
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        ' Each "sys_spec_<Name> = <n>" line of the game's settings sets the box of that
+        ' AccessibleName, 1 to 4 read back as Low to VeryHigh.
+        cfgReader = File.ReadAllText(Gamecfg)
+        For Each cfgLine As String In cfgReader.Split(ControlChars.Lf)
+            Dim cvar() As String = cfgLine.Split("="c)
+            If cvar.Length = 2 AndAlso cvar(0).Trim().StartsWith("sys_spec_") Then
+                For Each combo_settings As Control In GroupBox1.Controls
+                    If combo_settings.AccessibleName = cvar(0).Trim().Substring(9) Then
+                        combo_settings.Text = Choose(Val(cvar(1)), "Low", "Medium", "High", "VeryHigh")
+                    End If
+                Next
+            End If
+        Next
+        cmbglobal.Text = "Custom"
+    End Sub
+
+    Private Sub cmbglobal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbglobal.SelectedIndexChanged
+        ' A preset sets all eleven quality boxes; Custom leaves them as they are.
+        If cmbglobal.Text = "Custom" Then Exit Sub
+        globalchange = True
+        For Each combo_settings As Control In GroupBox1.Controls
+            If combo_settings.AccessibleName <> "" Then combo_settings.Text = cmbglobal.Text
+        Next
+        globalchange = False
+    End Sub
+
+    Private Sub Quality_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTex.SelectedIndexChanged, _
+            cmbObj.SelectedIndexChanged, cmbshadows.SelectedIndexChanged, cmbPhys.SelectedIndexChanged, cmbShaders.SelectedIndexChanged, _
+            cmbVol.SelectedIndexChanged, cmdGame.SelectedIndexChanged, cmbSound.SelectedIndexChanged, cmbWater.SelectedIndexChanged, _
+            cmbPart.SelectedIndexChanged, cmbPost.SelectedIndexChanged
+        ' A box changed by hand no longer matches a preset.
+        If Not globalchange Then cmbglobal.Text = "Custom"
+    End Sub
+
+    Private Sub cmbTimedemo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTimedemo.SelectedIndexChanged
+        ToolTip1.SetToolTip(cmbTimedemo, timedemos(cmbTimedemo.SelectedIndex, 1))
+        ' The level is the demo's folder, the last part of its path.
+        MapName = Path.GetFileName(timedemos(cmbTimedemo.SelectedIndex, 2).Replace("\", "/"))
+    End Sub
+
+    Private Sub btnViewSS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewSS.Click
+        If Directory.Exists(pathToMain & "ScreenShots") Then
+            Process.Start("explorer.exe", """" & pathToMain & "ScreenShots""")
+        Else
+            MessageBox.Show("No screenshots were found in " & pathToMain & "ScreenShots", "Not Found", _
+                System.Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -194,7 +249,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TweakingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TweakingToolStripMenuItem.Click
-        Form3.Show()
+        Form2.Show()
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenCfg.Click
