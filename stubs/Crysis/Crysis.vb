@@ -7,7 +7,8 @@ Imports System.Globalization
 Module Crysis
 
     Function Main(ByVal args() As String) As Integer
-        Dim game As String = Path.GetDirectoryName(Path.GetDirectoryName(Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory)))
+        ' The game folder holds Bin32 (or Bin64), which holds this program.
+        Dim game As String = Path.GetFullPath(Path.Combine(Reflection.Assembly.GetEntryAssembly().Location.Replace("\", "/"), "..", ".."))
         Dim level As String = "", cfgName As String = ""
         For i As Integer = 0 To args.Length - 2
             If args(i) = "+map" Then level = args(i + 1)
