@@ -9,6 +9,7 @@ Public Module Game
     Public ReadOnly Retail As String = MakeGame("retail", "6156")
     Public ReadOnly Demo As String = MakeGame("demo", "5000")
     Public ReadOnly Levels As String = Retail & "Game/Levels/"
+    Public ReadOnly PathCfg As String = Application.StartupPath & "/path.cfg"
 
     Private Function FindRepo(ByVal dir As String) As String
         If Directory.Exists(Path.Combine(dir, "stubs")) Then Return dir & "/"
@@ -24,11 +25,11 @@ Public Module Game
     End Function
 
     ' Form1_Load reads path.cfg beside the running program and the profile under "userprofile".
-    Function Start(Optional ByVal gameDir As String = Nothing, Optional ByVal freshIni As Boolean = True) As Form1
+    Function Start(Optional ByVal gameDir As String = Nothing, Optional ByVal freshIni As Boolean = True, Optional ByVal profile As String = Nothing) As Form1
         If gameDir Is Nothing Then gameDir = Retail
-        File.WriteAllText(Application.StartupPath & "/path.cfg", gameDir)
+        File.WriteAllText(PathCfg, gameDir)
         If freshIni Then File.Delete(Application.StartupPath & "/BenchmarkTool.ini")
-        Environment.SetEnvironmentVariable("userprofile", gameDir & "profile")
+        Environment.SetEnvironmentVariable("userprofile", If(profile, gameDir & "profile"))
         Dim f As New Form1
         f.Show()
         Return f
