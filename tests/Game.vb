@@ -40,25 +40,30 @@ Public Module Game
     Function Answer(ByVal act As Action, Optional ByVal name As String = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim answered As New HashSet(Of Form)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each dlg As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If dlg.GetType().Namespace <> "System.Windows.Forms" OrElse Not answered.Add(dlg) Then Continue For
-                                   Dim text As FieldInfo = dlg.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                   seen.Add(dlg.Text & If(text Is Nothing, "", ": " & text.GetValue(dlg)))
-                                   If name IsNot Nothing Then
-                                       For Each box As ComboBox In Boxes(dlg)
-                                           If box.Visible And box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = name
-                                       Next
-                                   End If
-                                   CType(If(dlg.AcceptButton, dlg.CancelButton), Button).PerformClick()
-                               Next
-                           End Sub
+        Ticking(act, Sub()
+                 For Each dlg As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                     If dlg.GetType().Namespace <> "System.Windows.Forms" OrElse Not answered.Add(dlg) Then Continue For
+                     Dim text As FieldInfo = dlg.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                     seen.Add(dlg.Text & If(text Is Nothing, "", ": " & text.GetValue(dlg)))
+                     If name IsNot Nothing Then
+                         For Each box As ComboBox In Boxes(dlg)
+                             If box.Visible And box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = name
+                         Next
+                     End If
+                     CType(If(dlg.AcceptButton, dlg.CancelButton), Button).PerformClick()
+                 Next
+                 End Sub)
+        Return seen
+    End Function
+
+    ' Runs act while tick is called every 100 ms on the form's thread.
+    Sub Ticking(ByVal act As Action, ByVal tick As Action)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub() tick()
         t.Start()
         act()
         t.Stop()
-        Return seen
-    End Function
+    End Sub
 
     Private Function Boxes(ByVal parent As Control) As IEnumerable(Of ComboBox)
         Return parent.Controls.OfType(Of ComboBox)().Concat(parent.Controls.Cast(Of Control)().SelectMany(AddressOf Boxes))

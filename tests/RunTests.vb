@@ -6,7 +6,7 @@ Public Class RunTests
     Private ReadOnly Cfg As String = Retail & "Game/Config/Custom_Benchmark.cfg"
 
     ' Queues one entry through ">>" from the boxes.
-    Friend Shared Sub Add(ByVal f As Form1, ByVal res As String, ByVal quality As String)
+    Private Shared Sub Add(ByVal f As Form1, ByVal res As String, ByVal quality As String)
         f.cmbResolution.Text = res
         f.cmbglobal.Text = quality
         f.Button9.PerformClick()
@@ -19,6 +19,8 @@ Public Class RunTests
     <Fact>
     Public Sub QueueOfTwoPlaysAndSummarizesEachRun()
         Using f As Form1 = Start()
+            f.btnBegin.PerformClick()
+            Assert.Equal("Error - The queue is empty, add runs with >> first" & vbCrLf, f.TextBox3.Text)
             Add(f, "800x600", "Low")
             Add(f, "1920x1200", "VeryHigh")
             f.btnBegin.PerformClick()
@@ -74,11 +76,7 @@ Public Class RunTests
         Using f As Form1 = Start()
             Add(f, "800x600", "Low")
             Add(f, "800x600", "High")
-            Dim t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub() If f.btnEnd.Enabled And f.btnEnd.Text <> "Pending Stop..." Then f.btnEnd.PerformClick()
-            t.Start()
-            f.btnBegin.PerformClick()
-            t.Stop()
+            Ticking(AddressOf f.btnBegin.PerformClick, Sub() If f.btnEnd.Enabled And f.btnEnd.Text <> "Pending Stop..." Then f.btnEnd.PerformClick())
             Assert.Equal(1, Runs())
             Assert.Equal("Queue stopped", f.Label30.Text)
             Assert.Equal("Stop Testing Run", f.btnEnd.Text)
@@ -92,19 +90,15 @@ Public Class RunTests
             Add(f, "800x600", "High")
             Dim heldRuns As Integer = -1
             Dim pausedAt As Date
-            Dim t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   If f.btnPause.Text = "Pause (3)" Then
-                                       f.btnPause.PerformClick()
-                                       pausedAt = Date.Now
-                                   ElseIf f.btnPause.Text = "Resume" And Date.Now > pausedAt.AddSeconds(5) Then
-                                       heldRuns = Runs()
-                                       f.btnPause.PerformClick()
-                                   End If
-                               End Sub
-            t.Start()
-            f.btnBegin.PerformClick()
-            t.Stop()
+            Ticking(AddressOf f.btnBegin.PerformClick, Sub()
+                                                           If f.btnPause.Text = "Pause (3)" Then
+                                                               f.btnPause.PerformClick()
+                                                               pausedAt = Date.Now
+                                                           ElseIf f.btnPause.Text = "Resume" And Date.Now > pausedAt.AddSeconds(5) Then
+                                                               heldRuns = Runs()
+                                                               f.btnPause.PerformClick()
+                                                           End If
+                                                       End Sub)
             Assert.Equal(1, heldRuns)
             Assert.Equal(2, Runs())
         End Using

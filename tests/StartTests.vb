@@ -78,16 +78,12 @@ Public Class StartTests
     Public Sub AboutOpensAndCloses()
         Using f As Form1 = Start()
             Dim version As String = Nothing
-            Dim t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each about As AboutBox1 In Application.OpenForms.OfType(Of AboutBox1)().ToList()
-                                       version = about.LabelVersion.Text
-                                       about.OKButton.PerformClick()
-                                   Next
-                               End Sub
-            t.Start()
-            f.AboutToolStripMenuItem.PerformClick()
-            t.Stop()
+            Ticking(AddressOf f.AboutToolStripMenuItem.PerformClick, Sub()
+                                                                         For Each about As AboutBox1 In Application.OpenForms.OfType(Of AboutBox1)().ToList()
+                                                                             version = about.LabelVersion.Text
+                                                                             about.OKButton.PerformClick()
+                                                                         Next
+                                                                     End Sub)
             Assert.StartsWith("Version ", version)
         End Using
     End Sub
