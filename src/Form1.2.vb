@@ -320,11 +320,7 @@ Partial Public Class Form1
             ' MakeSummary reads these lines back: the details must follow the "Run #" line.
             Logit("NEXT BENCH RUN- " & strEntry & " - " & DateTime.Now, True)
             Logit("Run #" & (item + 1) & " of " & ListBox1.Items.Count, True)
-            If chkX64.Checked Then
-                Logit(res & ", " & AA & ", " & DXVer & " 64 bit test", True)
-            Else
-                Logit(res & ", " & AA & ", " & DXVer & " 32 bit test", True)
-            End If
+            Logit(res & ", " & AA & ", " & DXVer & If(chkX64.Checked, " 64", " 32") & " bit test", True)
             Logit("Quality: " & GlobalSettings, True)
             Makecfg()
 
