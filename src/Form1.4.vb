@@ -237,15 +237,22 @@ Partial Public Class Form1
 
 
     Private Sub ListBox1_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListBox1.DragDrop
-
+        ' The dragged entry moves to the row it is dropped on, or to the end below the entries.
+        Dim Entry As String = e.Data.GetData(DataFormats.Text).ToString
+        Dim Row As Integer = ListBox1.IndexFromPoint(ListBox1.PointToClient(New Point(e.X, e.Y)))
+        If Row = ListBox.NoMatches Then Row = ListBox1.Items.Count - 1
+        ListBox1.Items.Remove(Entry)
+        ListBox1.Items.Insert(Row, Entry)
+        ListBox1.SelectedIndex = Row
     End Sub
 
     Private Sub ListBox1_DragOver(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListBox1.DragOver
-
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Move
     End Sub
 
     Private Sub ListBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
-
+        Dim Row As Integer = ListBox1.IndexFromPoint(e.Location)
+        If Row <> ListBox.NoMatches Then ListBox1.DoDragDrop(ListBox1.Items(Row).ToString, DragDropEffects.Move)
     End Sub
 
     Private Sub TweakingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TweakingToolStripMenuItem.Click

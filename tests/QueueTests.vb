@@ -72,4 +72,27 @@ Public Class QueueTests
             Assert.Empty(Answer(Sub() f.ComboBoxAA.Text = "8xQ"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DroppingAnEntryMovesItToTheRowUnderTheDropOrToTheEnd()
+        Using f As Form1 = Start()
+            For Each runs As String In {"1", "2", "3"}
+                f.txtruns.Text = runs
+                f.Button9.PerformClick()
+            Next
+            Dim queue() As String = f.ListBox1.Items.Cast(Of String)().ToArray()
+            Dim drop = Sub(entry As String, at As System.Drawing.Point)
+                           Dim screen As System.Drawing.Point = f.ListBox1.PointToScreen(at)
+                           Dim args As New DragEventArgs(New DataObject(DataFormats.Text, entry), 0, screen.X, screen.Y, DragDropEffects.Move, DragDropEffects.Move)
+                           GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ListBox1, {args})
+                       End Sub
+
+            drop(queue(0), f.ListBox1.GetItemRectangle(2).Location + New System.Drawing.Size(5, 5))
+            Assert.Equal({queue(1), queue(2), queue(0)}, f.ListBox1.Items.Cast(Of String)())
+            Assert.Equal(2, f.ListBox1.SelectedIndex)
+
+            drop(queue(1), New System.Drawing.Point(5, f.ListBox1.ClientSize.Height - 5))
+            Assert.Equal({queue(2), queue(0), queue(1)}, f.ListBox1.Items.Cast(Of String)())
+        End Using
+    End Sub
 End Class
