@@ -44,8 +44,8 @@ Partial Public Class Form1
             ' Every major version other than 6 is labelled XP. Only 5.1 also preselects
             ' RadioButton1.
             If WinMajVer = 5 Then
+                OSType = "XP"
                 If WinMinVer = 1 Then
-                    OSType = "XP"
                     RadioButton1.Checked = True
                 End If
             Else : OSType = "XP"
@@ -83,10 +83,10 @@ Partial Public Class Form1
                     ' directory.
                     If File.Exists(regkey.GetValue("InstallDir") & "Bin32\Crysis.exe") Then
                         pathToMain = regkey.GetValue("InstallDir")
-                        regkey.Close()
                         CrysisVersion = FileVersionInfo.GetVersionInfo(pathToMain & "Bin32\Crysis.exe").FilePrivatePart
                         If CrysisVersion >= "5767" Then isRetail = True
                     End If
+                    regkey.Close()
                 End If
             End If
 
@@ -97,11 +97,10 @@ Partial Public Class Form1
                 If regkey IsNot Nothing Then
                     If File.Exists(regkey.GetValue("InstallDir") & "Bin32\Crysis.exe") Then
                         pathToMain = regkey.GetValue("InstallDir")
-                        regkey.Close()
                         CrysisVersion = FileVersionInfo.GetVersionInfo(pathToMain & "Bin32\Crysis.exe").FilePrivatePart
                         If CrysisVersion >= "5767" Then isRetail = True
-                        isRetail = True
                     End If
+                    regkey.Close()
                 End If
             End If
 
@@ -114,10 +113,10 @@ Partial Public Class Form1
                 If regkey IsNot Nothing Then
                     If File.Exists(regkey.GetValue("InstallDir") & "Bin32\Crysis.exe") Then
                         pathToMain = regkey.GetValue("InstallDir")
-                        regkey.Close()
                         CrysisVersion = FileVersionInfo.GetVersionInfo(pathToMain & "Bin32\Crysis.exe").FilePrivatePart
                         isRetail = False
                     End If
+                    regkey.Close()
                 End If
             End If
 
@@ -126,10 +125,10 @@ Partial Public Class Form1
                 If regkey IsNot Nothing Then
                     If File.Exists(regkey.GetValue("InstallDir") & "Bin32\Crysis.exe") Then
                         pathToMain = regkey.GetValue("InstallDir")
-                        regkey.Close()
                         CrysisVersion = FileVersionInfo.GetVersionInfo(pathToMain & "Bin32\Crysis.exe").FilePrivatePart
                         isRetail = False
                     End If
+                    regkey.Close()
                 End If
             End If
         End If
