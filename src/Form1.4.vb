@@ -370,7 +370,7 @@ Partial Public Class Form1
                     SummaryData = SummaryData & "- " & line.Substring(0, (FilePosRunLow - 1))
 
                     FilePosRunHigh = InStr(FilePosRunLow + 1, line, ",")
-                    SummaryData = SummaryData & " " & line.Substring(FilePosRunLow + 1, FilePosRunHigh - FilePosRunLow - 1)
+                    SummaryData = SummaryData & " " & line.Substring(FilePosRunLow + 1, FilePosRunHigh - FilePosRunLow - 2)
 
                     FilePosPlayEnd = InStr(1, line, "bit test")
                     FixLen = Len(line)
@@ -401,9 +401,9 @@ Partial Public Class Form1
                     ' the start is 1 and the space is at 7, giving "Run #3".
                     SummaryData = SummaryData & ControlChars.CrLf & line.Substring(FilePosStart - 1, FilePosRunNumand - FilePosStart)
                     StartRunLogging = True
-                    ' Capture restarts at index 0 for each run. The array is not shrunk, so limit
-                    ' keeps the largest size reached so far.
+                    ' Capture restarts at index 0 of an empty array for each run.
                     numberOfRuns = 0
+                    ReDim FileContents(0)
 
                 End If
 
@@ -448,9 +448,9 @@ Partial Public Class Form1
                         SummaryData = SummaryData & " ~~ Overall Average FPS: " & tmpFPSAvg
                         ' Reset so the next run's total does not carry over.
                         tmpFPSAvg = 0
-                    Else
-                        ' With fewer than three stored values, only the last stored value is
-                        ' reported.
+                    ElseIf limit > 0 Then
+                        ' With one or two stored values, only the last stored value is
+                        ' reported; a run with none reports no average.
                         SummaryData = SummaryData & " ~~ Last Average FPS: " & FileContents(limit - 1)
                     End If
                 End If
@@ -509,6 +509,7 @@ Partial Public Class Form1
                     chkVsynch.Enabled = False
                 End If
 
+                TextBox3.Text = "Path set to - " & pathToMain
                 If IO.File.Exists(Gamecfg) Then
                     bGamecfg = True
                 Else
@@ -522,7 +523,6 @@ Partial Public Class Form1
                 ' The saved path keeps its trailing backslash, which every path built below relies
                 ' on.
                 File.WriteAllText(Application.StartupPath & "\path.cfg", pathToMain)
-                TextBox3.Text = "Path set to - " & pathToMain
                 pathToCrysis = pathToMain & "Bin32\crysis.exe"
                 strPathtoCFG = pathToMain & "Game\Config\Custom_Benchmark.cfg"
 

@@ -32,7 +32,7 @@ Public Class RunTests
                 ' The summary's average skips loop 0 of the three.
                 Dim fps = Regex.Matches(plays(k), "Average FPS: ([\d.]+)").Cast(Of Match)().Select(Function(m) Decimal.Parse(m.Groups(1).Value, CultureInfo.InvariantCulture)).ToList()
                 Assert.Equal(3, fps.Count)
-                Dim shown As Match = Regex.Match(summary, "Run #" & k & "- " & {"", "800x600", "1920x1200"}(k) & " No AA, 32 bit test, Quality: " & {"", "Low", "VeryHigh"}(k) & " ~~ Overall Average FPS: ([\d.]+)")
+                Dim shown As Match = Regex.Match(summary, "Run #" & k & "- " & {"", "800x600", "1920x1200"}(k) & " No AA 32 bit test, Quality: " & {"", "Low", "VeryHigh"}(k) & " ~~ Overall Average FPS: ([\d.]+)")
                 Assert.True(shown.Success, summary)
                 Assert.Equal(Math.Round(fps.Skip(1).Average(), 2), Math.Round(Decimal.Parse(shown.Groups(1).Value, CultureInfo.InvariantCulture), 2))
             Next
