@@ -8,7 +8,7 @@ Partial Class Form1
     Friend WithEvents cmbPhys As System.Windows.Forms.ComboBox
     Friend WithEvents cmbShaders As System.Windows.Forms.ComboBox
     Friend WithEvents cmbVol As System.Windows.Forms.ComboBox
-    Friend WithEvents cmdGame As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbGame As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents chkVsynch As System.Windows.Forms.CheckBox
     Friend WithEvents chkClearLog As System.Windows.Forms.CheckBox

@@ -15,7 +15,7 @@ Partial Class Form1
         Me.cmbPhys = New System.Windows.Forms.ComboBox
         Me.cmbShaders = New System.Windows.Forms.ComboBox
         Me.cmbVol = New System.Windows.Forms.ComboBox
-        Me.cmdGame = New System.Windows.Forms.ComboBox
+        Me.cmbGame = New System.Windows.Forms.ComboBox
         Me.Button5 = New System.Windows.Forms.Button
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
@@ -186,16 +186,16 @@ Partial Class Form1
         Me.cmbVol.Size = New System.Drawing.Size(81, 21)
         Me.cmbVol.TabIndex = 6
         '
-        'cmdGame
+        'cmbGame
         '
-        Me.cmdGame.AccessibleName = "GameEffects"
-        Me.cmdGame.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmdGame.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdGame.FormattingEnabled = True
-        Me.cmdGame.Location = New System.Drawing.Point(113, 225)
-        Me.cmdGame.Name = "cmdGame"
-        Me.cmdGame.Size = New System.Drawing.Size(81, 21)
-        Me.cmdGame.TabIndex = 7
+        Me.cmbGame.AccessibleName = "GameEffects"
+        Me.cmbGame.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbGame.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbGame.FormattingEnabled = True
+        Me.cmbGame.Location = New System.Drawing.Point(113, 225)
+        Me.cmbGame.Name = "cmbGame"
+        Me.cmbGame.Size = New System.Drawing.Size(81, 21)
+        Me.cmbGame.TabIndex = 7
         '
         'Button5
         '
@@ -1094,7 +1094,7 @@ Partial Class Form1
         Me.GroupBox1.Controls.Add(Me.cmbPart)
         Me.GroupBox1.Controls.Add(Me.cmbShaders)
         Me.GroupBox1.Controls.Add(Me.cmbPost)
-        Me.GroupBox1.Controls.Add(Me.cmdGame)
+        Me.GroupBox1.Controls.Add(Me.cmbGame)
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.Label6)

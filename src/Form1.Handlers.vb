@@ -9,7 +9,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveOutput.Click
+    Private Sub btnSaveOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveOutput.Click
         With SaveFileDialog1
             .Title = "Save Benchmark Results"
             .InitialDirectory = Application.StartupPath
@@ -30,7 +30,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         With FolderBrowserDialog1
             .RootFolder = Environment.SpecialFolder.MyComputer
             .Description = "Browse to and select a map folder"
@@ -85,7 +85,7 @@ Partial Public Class Form1
 
     Private Sub Quality_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTex.SelectedIndexChanged, _
             cmbObj.SelectedIndexChanged, cmbshadows.SelectedIndexChanged, cmbPhys.SelectedIndexChanged, cmbShaders.SelectedIndexChanged, _
-            cmbVol.SelectedIndexChanged, cmdGame.SelectedIndexChanged, cmbSound.SelectedIndexChanged, cmbWater.SelectedIndexChanged, _
+            cmbVol.SelectedIndexChanged, cmbGame.SelectedIndexChanged, cmbSound.SelectedIndexChanged, cmbWater.SelectedIndexChanged, _
             cmbPart.SelectedIndexChanged, cmbPost.SelectedIndexChanged
         ' A box changed by hand no longer matches a preset.
         If Not globalchange Then cmbglobal.Text = "Custom"
@@ -259,7 +259,7 @@ Partial Public Class Form1
         Form2.Show()
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenCfg.Click
+    Private Sub btnOpenCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenCfg.Click
         With OpenFileDialog1
             .Title = "Import optional cvars"
             .FileName = "*.cfg"
@@ -289,8 +289,8 @@ Partial Public Class Form1
         Dim FilePosEnd As Integer
         Dim GetAverageFPS As Boolean
         Dim StartRunLogging As Boolean
-        Dim PlayEnded As Boolean
-        Dim stwr As StreamReader
+        Dim PlayStarted As Boolean
+        Dim logReader As StreamReader
 
         Dim line As String
         Dim i, x As Integer
@@ -325,15 +325,15 @@ Partial Public Class Form1
         Else
 
 
-            stwr = New StreamReader(timedemos(cmbTimedemo.SelectedIndex, 2) & "\" & timedemos(cmbTimedemo.SelectedIndex, 0) _
+            logReader = New StreamReader(timedemos(cmbTimedemo.SelectedIndex, 2) & "\" & timedemos(cmbTimedemo.SelectedIndex, 0) _
 & ".log")
 
 
-            While stwr.Peek <> -1
+            While logReader.Peek <> -1
 
                 ' CrLf is appended to every line, so all length arithmetic below counts two
                 ' trailing characters.
-                line = stwr.ReadLine & ControlChars.CrLf
+                line = logReader.ReadLine & ControlChars.CrLf
 
 
                 ' Only the first line of the log is copied verbatim into the summary.
@@ -393,13 +393,13 @@ Partial Public Class Form1
                 FilePosStart = InStr(line, "Run #")
                 If FilePosStart > 0 Then
                     Dim FilePosRunNum As Integer
-                    Dim FilePosRunNumand As Integer
+                    Dim FilePosRunNumEnd As Integer
                     FilePosRunNum = InStr(FilePosStart, line, "#")
-                    FilePosRunNumand = InStr(FilePosRunNum, line, " ")
-                    PlayEnded = False
+                    FilePosRunNumEnd = InStr(FilePosRunNum, line, " ")
+                    PlayStarted = False
                     ' The text runs from "Run #" up to the first space after "#": for "Run #3 x"
                     ' the start is 1 and the space is at 7, giving "Run #3".
-                    SummaryData = SummaryData & ControlChars.CrLf & line.Substring(FilePosStart - 1, FilePosRunNumand - FilePosStart)
+                    SummaryData = SummaryData & ControlChars.CrLf & line.Substring(FilePosStart - 1, FilePosRunNumEnd - FilePosStart)
                     StartRunLogging = True
                     ' Capture restarts at index 0 of an empty array for each run.
                     numberOfRuns = 0
@@ -408,23 +408,23 @@ Partial Public Class Form1
                 End If
 
 
-                Dim FilePosRunAA As Integer
-                FilePosRunAA = InStr(line, "Quality:")
-                If FilePosRunAA > 0 Then
+                Dim FilePosQuality As Integer
+                FilePosQuality = InStr(line, "Quality:")
+                If FilePosQuality > 0 Then
                     FixLen = Len(line)
                     ' This drops the appended CrLf: "Quality: High" plus CrLf has length 15 and
                     ' yields 13 characters.
-                    SummaryData = SummaryData & ", " & line.Substring(FilePosRunAA - 1, (FixLen - FilePosRunAA - 1))
+                    SummaryData = SummaryData & ", " & line.Substring(FilePosQuality - 1, (FixLen - FilePosQuality - 1))
                 End If
                 ' "!TimeDemo Run" lines arm FPS capture only between "Play Started" and "TimeDemo
                 ' Play Ended".
                 If InStr(line, "Play Started") > 0 Then
-                    If PlayEnded = False Then
-                        PlayEnded = True
+                    If PlayStarted = False Then
+                        PlayStarted = True
                     End If
                 End If
 
-                If PlayEnded = True Then
+                If PlayStarted = True Then
                     Dim FilePosRun As Integer
                     FilePosRun = InStr(line, "!TimeDemo Run")
                     If FilePosRun > 0 Then
@@ -434,7 +434,7 @@ Partial Public Class Form1
 
 
                 If InStr(line, "TimeDemo Play Ended") > 0 Then
-                    PlayEnded = False
+                    PlayStarted = False
 
                     ' limit is one more than the last stored index. The average skips index 0 and
                     ' the empty top slot: with values at 0..3, limit is 4, so indices 1..3 are
@@ -456,7 +456,7 @@ Partial Public Class Form1
                 End If
             End While
 
-            stwr.Close()
+            logReader.Close()
             TextBox3.Text = TextBox3.Text & ControlChars.CrLf & SummaryData
             TextBox3.Select(TextBox3.Text.Length, 0)
             TextBox3.ScrollToCaret()
