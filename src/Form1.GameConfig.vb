@@ -10,9 +10,7 @@ Partial Public Class Form1
 #Region " Functions "
 
     Private Function ConvertAA(ByVal value As String) As String
-        Dim strAA As String 'combines the other 2 strings
-        ' This holds the length as text. The subtraction below converts it back to a number.
-        Dim lenAA As String
+        Dim lenAA As Integer
         lenAA = value.Length  'how many characters are the string
         ' Only the last character is the mode and only the first is the level. A two-digit level
         ' such as "16Q" therefore arrives as level "1", which is why "1" is tested below. An empty
@@ -386,7 +384,7 @@ Partial Public Class Form1
         Dim ClosePos As Integer
         ' SelectedIndex must be 0 or more, since Items.Item(-1) throws when no list entry is
         ' selected. The AA label is the text between the first two single quotes of that entry.
-        Dim strMessage As String = CType(ListBox1.Items.Item(ListBox1.SelectedIndex), String)
+        Dim strMessage As String = ListBox1.Items.Item(ListBox1.SelectedIndex)
         OpenPos = InStr(1, strMessage, "'")
         ClosePos = InStr(OpenPos + 1, strMessage, "'")
         ' InStr is 1-based and Substring is 0-based, so OpenPos already points just past the

@@ -18,10 +18,8 @@ Partial Public Class Form1
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim fname As String = SaveFileDialog1.FileName
             Dim outp As New StreamWriter(fname)
-            Dim OutputLines As String
-            OutputLines = TextBox3.Text
             ' Written as plain text whichever filter is chosen; an existing file is overwritten.
-            outp.Write(OutputLines)
+            outp.Write(TextBox3.Text)
             outp.Close()
         End If
     End Sub
@@ -133,8 +131,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
 
-        Dim ShaderAdj As Object
-        ShaderAdj = False
+        Dim ShaderAdj As Boolean = False
 
         With OpenFileDialog1
             .Title = "Import Custom Batch Run"
@@ -577,12 +574,8 @@ Partial Public Class Form1
         assaultHarborTMD = pathToMain & "Game\Levels\harbor\Assault_Harbor.tmd"
         assaultHarborCFG = pathToMain & "Game\Levels\harbor\Assault_Harbor.cfg"
 
-        Dim tmpAssaultHarborTMD As Boolean
-        tmpAssaultHarborTMD = System.IO.File.Exists(Application.StartupPath & "\Custom Timedemos\Assault_Harbor.tmd")
-
-
         'Check if file exists in the custom timedemos folder
-        If tmpAssaultHarborTMD = True Then
+        If System.IO.File.Exists(Application.StartupPath & "\Custom Timedemos\Assault_Harbor.tmd") Then
             'Check if file doesn't exist in levels - if true - copy the file to levels
             If System.IO.File.Exists(assaultHarborTMD) = False Then
                 System.IO.File.Copy(Application.StartupPath & "\Custom Timedemos\Assault_Harbor.tmd", assaultHarborTMD)

@@ -340,7 +340,7 @@ Partial Public Class Form1
             If StopFlag Or item = ListBox1.Items.Count - 1 Then Exit For
             For count As Integer = 3 To 1 Step -1
                 If Not PauseFlag Then btnPause.Text = "Pause (" & count & ")"
-                Sleep(10000000)
+                Sleep(TimeSpan.TicksPerSecond)
             Next
             If Not PauseFlag Then btnPause.Text = "Pause"
             While PauseFlag
@@ -418,11 +418,9 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        Dim tempCalc As Integer
         ' Label25 keeps the running total of queued loops and must hold an integer. For example,
         ' 10 already queued plus 5 gives 15.
-        tempCalc = CType(Label25.Text, Integer)
-        Label25.Text = tempCalc + (CType(txtruns.Text, Integer) * 1)
+        Label25.Text = CType(Label25.Text, Integer) + CType(txtruns.Text, Integer)
 
         ' Add returns the new item's index. Setting it as TopIndex scrolls the latest batch into
         ' view.
